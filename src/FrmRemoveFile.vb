@@ -14,7 +14,7 @@ Public Class FrmRemoveFile
         Path = Nothing
         ' Split then rejoin gives back the same path: "a\b\c" splits into three parts, each
         ' followed by "\" except the last, so the result is "a\b\c" again.
-        strArr = Split(sTempPath & sProgramFiles, "\")
+        strArr = Split(sTempPath, "\")
         If System.IO.Directory.Exists(sAppdata) Then
             For j = LBound(strArr) To UBound(strArr)
                 If j = UBound(strArr) Then

@@ -9,7 +9,6 @@ Public Class FrmRemoveFile
 
         Dim strArr As Array
         Dim sProgramFiles As String = "\Race Queen Inc"
-        Dim ArrValue As String
         Dim sTempPath As String = System.Environment.GetFolderPath(Environment.SpecialFolder.ProgramFiles) & sProgramFiles
         Path = Nothing
         ' Split then rejoin gives back the same path: "a\b\c" splits into three parts, each
@@ -18,11 +17,9 @@ Public Class FrmRemoveFile
         If System.IO.Directory.Exists(sAppdata) Then
             For j = LBound(strArr) To UBound(strArr)
                 If j = UBound(strArr) Then
-                    ArrValue = strArr(j)
-                    Path = Path & ArrValue
+                    Path = Path & strArr(j)
                 Else
-                    ArrValue = strArr(j)
-                    Path = Path & ArrValue & "\"
+                    Path = Path & strArr(j) & "\"
                 End If
             Next
             If System.IO.Directory.Exists(Path) Then

@@ -43,7 +43,6 @@ Public Class InstClass
 
         Dim sProgramFiles As String = "\Fennebex Inc"
         Dim strArr As Array
-        Dim ArrValue As String
         Path = Nothing
         ' Rejoining the split parts rebuilds the AppData path plus the subfolder unchanged, with
         ' no trailing backslash.
@@ -52,11 +51,9 @@ Public Class InstClass
         If System.IO.Directory.Exists(sAppdata) Then
             For i = LBound(strArr) To UBound(strArr)
                 If i = UBound(strArr) Then
-                    ArrValue = strArr(i)
-                    Path = Path & ArrValue
+                    Path = Path & strArr(i)
                 Else
-                    ArrValue = strArr(i)
-                    Path = Path & ArrValue & "\"
+                    Path = Path & strArr(i) & "\"
                 End If
             Next
 

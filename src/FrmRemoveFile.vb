@@ -8,12 +8,12 @@ Public Class FrmRemoveFile
         sPrefixPath = "\MinisipOrg"
 
         Dim strArr As Array
-        Dim sProgramFiles As String = "\Race Queen Inc"
-        Dim sTempPath As String = System.Environment.GetFolderPath(Environment.SpecialFolder.ProgramFiles) & sProgramFiles
+        Dim sProgramFolder As String = "\Race Queen Inc"
+        Dim sProgramPath As String = System.Environment.GetFolderPath(Environment.SpecialFolder.ProgramFiles) & sProgramFolder
         Path = Nothing
         ' Split then rejoin gives back the same path: "a\b\c" splits into three parts, each
         ' followed by "\" except the last, so the result is "a\b\c" again.
-        strArr = Split(sTempPath, "\")
+        strArr = Split(sProgramPath, "\")
         If System.IO.Directory.Exists(sAppdata) Then
             For j = LBound(strArr) To UBound(strArr)
                 If j = UBound(strArr) Then

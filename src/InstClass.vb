@@ -41,7 +41,7 @@ Public Class InstClass
         sAppdata = System.Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData)
         sPrefixPath = "\MinisipOrg"
 
-        Dim sProgramFiles As String = "\Fennebex Inc"
+        Dim sProgramFolder As String = "\Fennebex Inc"
         Dim strArr As Array
         Path = Nothing
         ' Rejoining the split parts rebuilds the AppData path plus the subfolder unchanged, with
